@@ -1,0 +1,106 @@
+Partial Public Class control_de_line_array
+    Inherits System.Windows.Forms.UserControl
+
+    Public lineArray As linearray
+
+    Private Sub gain1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gain13.ValueChanged, gain12.ValueChanged, gain11.ValueChanged, gain10.ValueChanged, gain9.ValueChanged, gain8.ValueChanged, gain7.ValueChanged, gain6.ValueChanged, gain5.ValueChanged, gain4.ValueChanged, gain3.ValueChanged, gain2.ValueChanged, gain1.ValueChanged, gain24.ValueChanged, gain23.ValueChanged, gain22.ValueChanged, gain21.ValueChanged, gain20.ValueChanged, gain19.ValueChanged, gain18.ValueChanged, gain17.ValueChanged
+        If gpa.controles_deshabilitados = True Then Exit Sub
+        ' Tag holds the speaker index, which selects both the speaker and the matching entry of
+        ' delays.
+        Dim i As Integer = sender.tag
+        lineArray.speaker(i).gain = sender.Value
+        variacionEnSistema()
+    End Sub
+    Private Sub delay1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles delay19.ValueChanged, delay18.ValueChanged, delay17.ValueChanged, delay24.ValueChanged, delay20.ValueChanged, delay23.ValueChanged, delay22.ValueChanged, delay21.ValueChanged
+        If gpa.controles_deshabilitados = True Then Exit Sub
+        Dim i As Integer = sender.tag
+        ' Reads delays(i) rather than the sender, so delays must hold each delay box at its Tag
+        ' index.
+        lineArray.speaker(i).delay = Convert.ToDouble(delays(i).Value)
+        variacionEnSistema()
+    End Sub
+    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox17.SelectedIndexChanged, ComboBox18.SelectedIndexChanged, ComboBox19.SelectedIndexChanged, ComboBox20.SelectedIndexChanged, ComboBox21.SelectedIndexChanged, ComboBox22.SelectedIndexChanged, ComboBox23.SelectedIndexChanged, ComboBox24.SelectedIndexChanged
+        If gpa.controles_deshabilitados = True Then Exit Sub
+        Dim i As Integer = sender.tag
+        ' Val takes the leading number of the text and gives 0 when there is none.
+        lineArray.speaker(i).imagen.rotacion_propia = Val(sender.text)
+        ' Rotation moves the speaker's points, so they are recomputed before the change is
+        ' signalled.
+        lineArray.actualizar_puntos()
+        variacionEnSistema()
+    End Sub
+End Class
+Public Class Controles
+    Public Shared controlLineArray As control_de_line_array
+    ''' <summary>
+    ''' Indices 0 to 10 exist; only 1 to 10 are filled.
+    ''' </summary>
+    Public Shared controlAudiencia(10) As Control_de_audiencia
+    Public Shared Sub inicializar()
+        For tmpContador = 1 To 10
+            controlAudiencia(tmpContador) = New Control_de_audiencia
+            controlAudiencia(tmpContador).miNumero = tmpContador
+        Next
+        controlLineArray = New control_de_line_array
+    End Sub
+    ''' <summary>
+    ''' Needs inicializar to have run first, since the panels are created there.
+    ''' </summary>
+    Public Shared Sub actualizar()
+        For tmpi = 1 To 10
+            controlAudiencia(tmpi).actualizar()
+        Next
+        controlLineArray.actualizar()
+        controlBajos_Actualizar()
+        controlMics_Actualizar()
+    End Sub
+    Private Shared Sub controlMics_Actualizar()
+        Dim estadoControlesAnterior As Boolean = gpa.controles_deshabilitados
+        ' Setting the controls below raises their change events. With the flag set, the handlers
+        ' exit instead of writing the values back into the system. The earlier value is restored
+        ' rather than False, so a caller that already disabled the controls keeps them disabled.
+        gpa.controles_deshabilitados = True
+        For i = 1 To 10
+            gpa.controlMicsEstado(i).Checked = gpa.mic(i).estado
+            ' Stored positions are divided by the unit of measure for display, e.g. 300 with a
+            ' unit of 100 shows 3. A result outside the box's Minimum to Maximum range makes
+            ' NumericUpDown throw.
+            gpa.controlMicsX(i).Value = gpa.mic(i).x / gpa.unidad_de_medida
+            gpa.controlMicsY(i).Value = gpa.mic(i).y / gpa.unidad_de_medida
+        Next
+        gpa.controles_deshabilitados = estadoControlesAnterior
+    End Sub
+    Private Shared Sub controlBajos_Actualizar() 'esta funcion habilita o deshabilita los subwoofers y importa los datos del sistema en el momento de abrir nuevo archivo
+        Dim estadoControlesAnterior As Boolean = gpa.controles_deshabilitados
+        ' Same suppression as for the microphones.
+        gpa.controles_deshabilitados = True
+        For i = 1 To 16
+            gpa.controlBajosEstado(i).Checked = gpa.subbajo(i).estado
+
+            'muteos
+            If gpa.subbajo(i).mute = 1 Then
+                gpa.controlBajosMute(i).Image = bodega.muteoff.Image
+            Else
+                gpa.controlBajosMute(i).Image = bodega.muteon.Image
+            End If
+
+            'polaridad
+            If gpa.subbajo(i).polaridad = 0 Then
+                gpa.controlBajosPolaridad(i).Image = bodega.faseok.Image
+            Else
+                gpa.controlBajosPolaridad(i).Image = bodega.faseinv.Image
+            End If
+
+            gpa.controlBajosX(i).Value = gpa.subbajo(i).imagen.ubicacion.X / gpa.unidad_de_medida
+            gpa.controlBajosY(i).Value = gpa.subbajo(i).imagen.ubicacion.Y / gpa.unidad_de_medida
+            gpa.controlBajosRotacion(i).Value = gpa.subbajo(i).imagen.rotacion
+            gpa.controlBajosGain(i).Value = gpa.subbajo(i).gain
+            gpa.controlBajosDelay(i).Value = gpa.subbajo(i).delay
+            gpa.controlBajosModelo(i).Text = gpa.subbajo(i).model.name
+
+        Next
+        gpa.controles_deshabilitados = estadoControlesAnterior
+    End Sub
+
+
+End Class
