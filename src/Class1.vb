@@ -432,3 +432,46 @@ Public Class ModeloDeSub
         imagen.numeroDePuntoAnclajeInferior = 4
     End Sub
 End Class
+
+Public Class punto
+    Public x As Double
+    Public y As Double
+End Class
+
+''' <summary>
+''' A Structure, so the elements of an array of it exist without New.
+''' </summary>
+Public Structure par_de_numeros
+    Public numero_1 As Integer
+    Public numero_2 As Integer
+End Structure
+
+Public Class altavozarray
+    Public imagen As New figura2d
+    Public estado As Boolean
+    Public gain As Double
+    Public delay As Double
+    Public mute As Integer      ' 1 silencia la caja, 0 la deja sonar
+End Class
+
+Public Class subbajo
+    Public imagen As New figura2d
+    Public estado As Boolean
+    Public mute As Integer      ' 1 silencia el subbajo, 0 lo deja sonar
+    Public polaridad As Integer ' 1 invierte la polaridad
+    Public gain As Double
+    Public delay As Double
+    Public model As ModeloDeSub
+
+    ''' <summary>
+    ''' Gives imagen the outline of ModeloDeSub.generaImagenSimple for this size, and places it.
+    ''' </summary>
+    Public Sub setDimensiones(ByVal alto As Double, ByVal profundidad As Double)
+        Dim forma As New ModeloDeSub
+        forma.alto = alto
+        forma.profundidad = profundidad
+        forma.imagen = imagen
+        forma.generaImagenSimple()
+        imagen.actualizar_puntos()
+    End Sub
+End Class

@@ -94,7 +94,7 @@ Partial Public Class control_de_line_array
         gpa.controles_deshabilitados = estado_de_controles_deshabilitado
     End Sub
 
-    Private Sub elije_modelo_de_array_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub elije_modelo_de_array_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles elije_modelo_de_array.SelectedIndexChanged
         If gpa.controles_deshabilitados Then Exit Sub
         ' Re-selecting the current model would otherwise run lineArray.reset. That would discard
         ' the per-box settings with no real change of model.
@@ -128,7 +128,7 @@ Partial Public Class control_de_line_array
         gpa.controles_deshabilitados = estado_de_controles_deshabilitado
     End Sub
 
-    Private Sub CheckBox36_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox36_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles jEstado.CheckedChanged
         If gpa.controles_deshabilitados Then Exit Sub
         lineArray.estado = jEstado.Checked
         variacionEnSistema()
@@ -138,14 +138,14 @@ Partial Public Class control_de_line_array
     ''' Count, position and rotation change the geometry. actualizar_puntos must run before the
     ''' response is recalculated, or the response would use the old points.
     ''' </summary>
-    Private Sub numerodeclusters_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub numerodeclusters_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numerodeclusters.ValueChanged
         If gpa.controles_deshabilitados Then Exit Sub
         lineArray.numero_de_speakers = numerodeclusters.Value
         lineArray.actualizar_puntos()
         variacionEnSistema()
     End Sub
 
-    Private Sub xsuperior_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub xsuperior_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xsuperior.ValueChanged
         If gpa.controles_deshabilitados Then Exit Sub
         lineArray.ubicacion.X = xsuperior.Value
 
@@ -154,7 +154,7 @@ Partial Public Class control_de_line_array
 
     End Sub
 
-    Private Sub ysuperior_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ysuperior_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ysuperior.ValueChanged
         If gpa.controles_deshabilitados Then Exit Sub
         lineArray.ubicacion.Y = ysuperior.Value
 
@@ -162,7 +162,7 @@ Partial Public Class control_de_line_array
         variacionEnSistema()
     End Sub
 
-    Private Sub rotaciontotal_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rotaciontotal_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rotaciontotal.ValueChanged
         If gpa.controles_deshabilitados Then Exit Sub
         lineArray.rotacion = rotaciontotal.Value
 
@@ -173,12 +173,12 @@ Partial Public Class control_de_line_array
     ''' <summary>
     ''' Gain, delay and on/off leave the geometry unchanged, so only the response is recalculated.
     ''' </summary>
-    Private Sub gain_master_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub gain_master_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gain_master.ValueChanged
         If gpa.controles_deshabilitados Then Exit Sub
         lineArray.gain_master = gain_master.Value
         variacionEnSistema()
     End Sub
-    Private Sub delay_master_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub delay_master_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles delay_master.ValueChanged
         If gpa.controles_deshabilitados Then Exit Sub
         lineArray.delay_master = delay_master.Value
         variacionEnSistema()
@@ -187,14 +187,14 @@ Partial Public Class control_de_line_array
     ''' <summary>
     ''' The number of subwoofers changes the points, so they are recomputed as for the main boxes.
     ''' </summary>
-    Private Sub NumericUpDown124_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NumericUpDown124_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numeroDeSubs.ValueChanged
         If gpa.controles_deshabilitados Then Exit Sub
         lineArray.numero_de_subbajos = numeroDeSubs.Value
         lineArray.actualizar_puntos()
         variacionEnSistema()
     End Sub
 
-    Private Sub comboModeloSubArray_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub comboModeloSubArray_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboModeloSubArray.SelectedIndexChanged
         If gpa.controles_deshabilitados Then Exit Sub
         Dim combo_modelo_sub As ComboBox = sender
         Dim numero As String = combo_modelo_sub.Text
@@ -208,6 +208,7 @@ Partial Public Class control_de_line_array
     Private Sub mute1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
          mute1.Click, mute2.Click, mute3.Click, mute4.Click, mute5.Click, _
          mute6.Click, mute7.Click, mute8.Click, mute9.Click, mute10.Click, mute11.Click, mute12.Click, _
+         mute13.Click, mute14.Click, mute15.Click, mute16.Click, _
          mute17.Click, mute18.Click, mute19.Click, mute20.Click, mute21.Click, mute22.Click, _
          mute23.Click, mute24.Click
 

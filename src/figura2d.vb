@@ -2,11 +2,11 @@ Public Class figura2d
     Public x As Double
     Public y As Double
     Public ubicacion As PointF
-    Public vertice() As PointF
-    Public p() As PointF
+    Public vertice(20) As PointF
+    Public p(20) As PointF
     Public punto() As Point
     Public numero_de_puntos As Integer
-    Public par_de_puntos() As par_de_numeros
+    Public par_de_puntos(20) As par_de_numeros
     Public numeroDePuntoAnclajeSuperior As Integer
     Public numeroDePuntoAnclajeInferior As Integer
     Public origen As PointF
