@@ -43,7 +43,7 @@ Public Class gpa
     Public Sub New()
         InitializeComponent()
         Dim titulos() As String = {"Mute", "Pol.", "X (m)", "Y (m)", "Rotation", "Gain (dB)", "Delay (ms)", "Model"}
-        Dim columnas() As Integer = {80, 108, 140, 225, 310, 385, 450, 525}
+        Dim columnas() As Integer = {80, 108, 140, 220, 300, 380, 460, 540}
         For c As Integer = 0 To 7
             nuevaEtiqueta(paginaBajos, titulos(c), columnas(c))
         Next
@@ -58,27 +58,27 @@ Public Class gpa
             paginaBajos.Controls.Add(controlBajosPolaridad(i))
             AddHandler controlBajosPolaridad(i).Click, AddressOf controlBajosPolaridad_Click
             controlBajosX(i) = nuevaCaja(paginaBajos, i, 140, -5000, 5000, 2, AddressOf controlBajos_Cambio)
-            controlBajosY(i) = nuevaCaja(paginaBajos, i, 225, -5000, 5000, 2, AddressOf controlBajos_Cambio)
-            controlBajosRotacion(i) = nuevaCaja(paginaBajos, i, 310, -180, 180, 0, AddressOf controlBajos_Cambio)
-            controlBajosGain(i) = nuevaCaja(paginaBajos, i, 385, -30, 6, 0, AddressOf controlBajos_Cambio)
-            controlBajosDelay(i) = nuevaCaja(paginaBajos, i, 450, 0, 50, 2, AddressOf controlBajos_Cambio)
-            controlBajosModelo(i) = New ComboBox With {.Tag = i, .Location = New Point(525, 26 * i), .Size = New Size(130, 21)}
+            controlBajosY(i) = nuevaCaja(paginaBajos, i, 220, -5000, 5000, 2, AddressOf controlBajos_Cambio)
+            controlBajosRotacion(i) = nuevaCaja(paginaBajos, i, 300, -180, 180, 0, AddressOf controlBajos_Cambio)
+            controlBajosGain(i) = nuevaCaja(paginaBajos, i, 380, -30, 6, 0, AddressOf controlBajos_Cambio)
+            controlBajosDelay(i) = nuevaCaja(paginaBajos, i, 460, 0, 50, 2, AddressOf controlBajos_Cambio)
+            controlBajosModelo(i) = New ComboBox With {.Tag = i, .Location = New Point(540, 26 * i), .Size = New Size(130, 21)}
             paginaBajos.Controls.Add(controlBajosModelo(i))
             AddHandler controlBajosModelo(i).SelectedIndexChanged, AddressOf controlBajosModelo_SelectedIndexChanged
         Next
         nuevaEtiqueta(paginaMics, "X (m)", 80)
-        nuevaEtiqueta(paginaMics, "Y (m)", 165)
+        nuevaEtiqueta(paginaMics, "Y (m)", 160)
         For i As Integer = 1 To 10
             controlMicsEstado(i) = New CheckBox With {.Text = "Mic " & i, .Tag = i, .Location = New Point(5, 26 * i), .Size = New Size(70, 20), .ForeColor = colores(i - 1)}
             paginaMics.Controls.Add(controlMicsEstado(i))
             AddHandler controlMicsEstado(i).CheckedChanged, AddressOf controlMics_Cambio
             controlMicsX(i) = nuevaCaja(paginaMics, i, 80, -5000, 5000, 2, AddressOf controlMics_Cambio)
-            controlMicsY(i) = nuevaCaja(paginaMics, i, 165, -5000, 5000, 2, AddressOf controlMics_Cambio)
+            controlMicsY(i) = nuevaCaja(paginaMics, i, 160, -5000, 5000, 2, AddressOf controlMics_Cambio)
         Next
     End Sub
 
     Private Sub nuevaEtiqueta(ByVal pagina As Control, ByVal texto As String, ByVal x As Integer)
-        pagina.Controls.Add(New Label With {.Text = texto, .Location = New Point(x, 6), .Size = New Size(75, 16)})
+        pagina.Controls.Add(New Label With {.Text = texto, .Location = New Point(x, 6), .AutoSize = True})
     End Sub
 
     Private Function nuevaCaja(ByVal pagina As Control, ByVal fila As Integer, ByVal x As Integer, ByVal minimo As Integer, ByVal maximo As Integer, ByVal decimales As Integer, ByVal manejador As EventHandler) As NumericUpDown
@@ -109,8 +109,8 @@ Public Class gpa
         For i As Integer = 1 To 10
             mic(i) = New microfono
             mic(i).color = colores(i - 1)
-            mic(i).x = (9 + i) * unidad_de_medida
-            mic(i).y = -2 * unidad_de_medida
+            mic(i).x = (10 + 2.5 * ((i - 1) Mod 5)) * unidad_de_medida
+            mic(i).y = (-2 - 3 * ((i - 1) \ 5)) * unidad_de_medida
             audiencia(i) = New linea
         Next
         mic(1).estado = True            ' delante del array, que mira hacia +X
@@ -118,8 +118,11 @@ Public Class gpa
         Controles.controlLineArray.lineArray = lineArray
         Controles.controlLineArray.inicializar()
         paginaLineArray.Controls.Add(Controles.controlLineArray)
+        For c As Integer = 0 To 3
+            nuevaEtiqueta(paginaAudiencia, {"x1 (m)", "y1 (m)", "x2 (m)", "y2 (m)"}(c), 115 + 90 * c)
+        Next
         For i As Integer = 1 To 10
-            Controles.controlAudiencia(i).Location = New Point(5, 32 * i - 27)
+            Controles.controlAudiencia(i).Location = New Point(5, 32 * i - 6)
             paginaAudiencia.Controls.Add(Controles.controlAudiencia(i))
         Next
         Controles.actualizar()
