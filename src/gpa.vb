@@ -151,34 +151,32 @@ Public Class gpa
         variacion_respuesta_frecuencia()
     End Sub
 
-    ''' <summary>
-    ''' Toggles mute between 0 and 1 and swaps bodega's images, as control_de_line_array.mute1_Click does.
-    ''' </summary>
     Private Sub controlBajosMute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If controles_deshabilitados Then Exit Sub
         Dim i As Integer = sender.Tag
-        If subbajo(i).mute = 1 Then
-            subbajo(i).mute = 0
-            controlBajosMute(i).Image = bodega.muteon.Image
-        Else
-            subbajo(i).mute = 1
-            controlBajosMute(i).Image = bodega.muteoff.Image
-        End If
+        subbajo(i).mute = conmuta(subbajo(i).mute, controlBajosMute(i), bodega.muteon, bodega.muteoff)
         variacion_respuesta_frecuencia()
     End Sub
 
     Private Sub controlBajosPolaridad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If controles_deshabilitados Then Exit Sub
         Dim i As Integer = sender.Tag
-        If subbajo(i).polaridad = 1 Then
-            subbajo(i).polaridad = 0
-            controlBajosPolaridad(i).Image = bodega.faseok.Image
-        Else
-            subbajo(i).polaridad = 1
-            controlBajosPolaridad(i).Image = bodega.faseinv.Image
-        End If
+        subbajo(i).polaridad = conmuta(subbajo(i).polaridad, controlBajosPolaridad(i), bodega.faseok, bodega.faseinv)
         variacion_respuesta_frecuencia()
     End Sub
+
+    ''' <summary>
+    ''' Toggles a value between 0 and 1 and shows bodega's matching picture, as
+    ''' control_de_line_array.mute1_Click does; returns the new value.
+    ''' </summary>
+    Private Function conmuta(ByVal valor As Integer, ByVal boton As Button, ByVal cero As PictureBox, ByVal uno As PictureBox) As Integer
+        If valor = 1 Then
+            boton.Image = cero.Image
+            Return 0
+        End If
+        boton.Image = uno.Image
+        Return 1
+    End Function
 
     Private Sub controlMics_Cambio(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If controles_deshabilitados Then Exit Sub

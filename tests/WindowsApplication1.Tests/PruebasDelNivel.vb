@@ -3,8 +3,7 @@ Public Class PruebasDelNivel
     <Fact>
     Sub ElNivelEnElMicSigueAlSistema()
         Dim g As gpa = principal()
-        Dim antes(31) As Double
-        Array.Copy(Enumerable.Range(0, 32).Select(Function(b) g.nivel(1, b)).ToArray(), antes, 32)
+        Dim antes() As Double = Enumerable.Range(0, 32).Select(Function(b) g.nivel(1, b)).ToArray()
         Dim vista As Image = g.vista.Image
         Controles.controlLineArray.gain_master.Value = -6
         Try

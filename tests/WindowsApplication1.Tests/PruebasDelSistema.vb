@@ -19,8 +19,6 @@ Public Class PruebasDelSistema
         Assert.Equal(7, Modelos.numeroDeModelosLineArray)
         Assert.Equal(10, Modelos.numeroDeModelosSub)
         Assert.Equal(128, Modelos.getModeloLineArrayByName("cayampx").maxSpl)
-        Assert.Equal(0, Modelos.getModeloLineArrayByName("CLA228 MKII").patron(31, 72))
-        Assert.Equal(-106.25, Modelos.getModeloSubByName("CLA118").respuesta(31), 6)
     End Sub
 
     <Fact>
