@@ -311,22 +311,22 @@ Public Class gpa
             Next
             For m As Integer = 1 To 10
                 If Not mic(m).estado Then Continue For
-                Dim lapiz As New Pen(mic(m).color)
-                With mic(m)
-                    .actualizarp()
-                    g.DrawLine(lapiz, pantalla(.p1.x, .p1.y), pantalla(.p2.x, .p2.y))
-                    g.DrawLine(lapiz, pantalla(.p2.x, .p2.y), pantalla(.p3.x, .p3.y))
-                    g.DrawLine(lapiz, pantalla(.p2.x, .p2.y), pantalla(.p4.x, .p4.y))
-                    g.DrawLine(lapiz, pantalla(.p4.x, .p4.y), pantalla(.p5.x, .p5.y))
-                    g.DrawLine(lapiz, pantalla(.p6.x, .p6.y), pantalla(.p7.x, .p7.y))
-                    dibuja_circulo(g, lapiz, .punto1_circulo1, .diametro_circulo1)
-                    dibuja_circulo(g, lapiz, .punto1_circulo2, .diametro_circulo2)
-                    Dim lugar As PointF = pantalla(.x, .y)
-                    Using pincel As New SolidBrush(.color)
-                        g.DrawString(m & "   " & nivel(m, banda).ToString("0.0") & " dB", Font, pincel, lugar.X + .lugarnumerox, lugar.Y + .lugarnumeroy)
-                    End Using
-                End With
-                lapiz.Dispose()
+                Using lapiz As New Pen(mic(m).color)
+                    With mic(m)
+                        .actualizarp()
+                        g.DrawLine(lapiz, pantalla(.p1.x, .p1.y), pantalla(.p2.x, .p2.y))
+                        g.DrawLine(lapiz, pantalla(.p2.x, .p2.y), pantalla(.p3.x, .p3.y))
+                        g.DrawLine(lapiz, pantalla(.p2.x, .p2.y), pantalla(.p4.x, .p4.y))
+                        g.DrawLine(lapiz, pantalla(.p4.x, .p4.y), pantalla(.p5.x, .p5.y))
+                        g.DrawLine(lapiz, pantalla(.p6.x, .p6.y), pantalla(.p7.x, .p7.y))
+                        dibuja_circulo(g, lapiz, .punto1_circulo1, .diametro_circulo1)
+                        dibuja_circulo(g, lapiz, .punto1_circulo2, .diametro_circulo2)
+                        Dim lugar As PointF = pantalla(.x, .y)
+                        Using pincel As New SolidBrush(.color)
+                            g.DrawString(m & "   " & nivel(m, banda).ToString("0.0") & " dB", Font, pincel, lugar.X + .lugarnumerox, lugar.Y + .lugarnumeroy)
+                        End Using
+                    End With
+                End Using
             Next
         End Using
         Dim anterior As Image = vista.Image
