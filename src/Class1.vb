@@ -325,8 +325,12 @@ Public Class microfono
         diafragma.y = diafragma.y - b
         punto1_circulo1.x = punto1_circulo1.x + a
         punto1_circulo1.y = punto1_circulo1.y - b
+        punto2_circulo1.x = punto2_circulo1.x + a
+        punto2_circulo1.y = punto2_circulo1.y - b
         punto1_circulo2.x = punto1_circulo2.x + a
         punto1_circulo2.y = punto1_circulo2.y - b
+        punto2_circulo2.x = punto2_circulo2.x + a
+        punto2_circulo2.y = punto2_circulo2.y - b
     End Sub
 
     ''' <summary>

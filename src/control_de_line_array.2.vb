@@ -108,9 +108,9 @@ Partial Public Class control_de_line_array
         ' old model's values.
         lineArray.reset()
         lineArray.actualizar_puntos()
-        actualizar()
         ' A new model may offer a different set of angles, so every box's list is rebuilt from it.
         actualizar_controles_de_angulos()
+        actualizar()
 
     End Sub
     ''' <summary>

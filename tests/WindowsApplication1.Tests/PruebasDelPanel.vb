@@ -9,6 +9,8 @@ Public Class PruebasDelPanel
         panel.elije_modelo_de_array.SelectedItem = "GEMA"
         Assert.Equal("GEMA", g.lineArray.model.name)
         Assert.Equal(0.0, g.lineArray.speaker(3).imagen.rotacion_propia)
+        Assert.Equal("0", panel.ComboBox3.Text)
+        Assert.Equal(0, panel.ComboBox3.SelectedIndex)
         Assert.Equal(8, panel.ComboBox1.Items.Count)
         Assert.Equal(8, panel.ComboBox24.Items.Count)
         panel.elije_modelo_de_array.SelectedItem = "BLACK"

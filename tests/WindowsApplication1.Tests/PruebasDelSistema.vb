@@ -71,6 +71,22 @@ Public Class PruebasDelSistema
             Assert.Same(almacen().faseok.Image, g.controlBajosPolaridad(i).Image)
         Next
         Assert.Equal(Modelos.subModel(1).alto, g.subbajo(16).imagen.vertice(1).Y * 2, 5)
+        ' A stored place that the boxes can't show fails the refresh, but leaves the handlers on.
+        Dim lugar As PointF = g.subbajo(1).imagen.ubicacion, x As Double = g.mic(1).x
+        Try
+            g.subbajo(1).imagen.ubicacion = New PointF(10000, lugar.Y)
+            Assert.ThrowsAny(Of ArgumentException)(Sub() Controles.actualizar())
+            Assert.False(g.controles_deshabilitados)
+            g.subbajo(1).imagen.ubicacion = lugar
+            g.mic(1).x = 10000
+            Assert.ThrowsAny(Of ArgumentException)(Sub() Controles.actualizar())
+            Assert.False(g.controles_deshabilitados)
+        Finally
+            g.subbajo(1).imagen.ubicacion = lugar
+            g.mic(1).x = x
+            Controles.actualizar()
+            g.controles_deshabilitados = False
+        End Try
     End Sub
 
     <Fact>
@@ -115,6 +131,13 @@ Public Class PruebasDelSistema
         Assert.Equal(6.5, g.mic(2).x)
         Assert.Equal(-1.0, g.mic(2).y)
         Assert.InRange(g.nivel(2, 18), 100.0, 200.0)
+        ' Both circles' boxes: the first centred on p4, the second ending at p7 on its level.
+        With g.mic(2)
+            Assert.Equal(.p4.x, (.punto1_circulo1.x + .punto2_circulo1.x) / 2, 6)
+            Assert.Equal(.p4.y, (.punto1_circulo1.y + .punto2_circulo1.y) / 2, 6)
+            Assert.Equal(.p7.x, .punto2_circulo2.x, 6)
+            Assert.Equal(.p7.y, (.punto1_circulo2.y + .punto2_circulo2.y) / 2, 6)
+        End With
         g.controlMicsEstado(2).Checked = False
     End Sub
 
