@@ -5,9 +5,9 @@ Public Class Controles
     ''' </summary>
     Public Shared controlAudiencia(10) As Control_de_audiencia
     Public Shared Sub inicializar()
-        For tmpContador = 1 To 10
-            controlAudiencia(tmpContador) = New Control_de_audiencia
-            controlAudiencia(tmpContador).miNumero = tmpContador
+        For i = 1 To 10
+            controlAudiencia(i) = New Control_de_audiencia
+            controlAudiencia(i).miNumero = i
         Next
         controlLineArray = New control_de_line_array
     End Sub
@@ -15,8 +15,8 @@ Public Class Controles
     ''' Needs inicializar to have run first, since the panels are created there.
     ''' </summary>
     Public Shared Sub actualizar()
-        For tmpi = 1 To 10
-            controlAudiencia(tmpi).actualizar()
+        For i = 1 To 10
+            controlAudiencia(i).actualizar()
         Next
         controlLineArray.actualizar()
         controlBajos_Actualizar()
