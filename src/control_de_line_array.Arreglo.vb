@@ -128,7 +128,7 @@ Partial Public Class control_de_line_array
         gpa.controles_deshabilitados = estado_de_controles_deshabilitado
     End Sub
 
-    Private Sub CheckBox36_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles jEstado.CheckedChanged
+    Private Sub jEstado_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles jEstado.CheckedChanged
         If gpa.controles_deshabilitados Then Exit Sub
         lineArray.estado = jEstado.Checked
         variacionEnSistema()
@@ -187,7 +187,7 @@ Partial Public Class control_de_line_array
     ''' <summary>
     ''' The number of subwoofers changes the points, so they are recomputed as for the main boxes.
     ''' </summary>
-    Private Sub NumericUpDown124_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numeroDeSubs.ValueChanged
+    Private Sub numeroDeSubs_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numeroDeSubs.ValueChanged
         If gpa.controles_deshabilitados Then Exit Sub
         lineArray.numero_de_subbajos = numeroDeSubs.Value
         lineArray.actualizar_puntos()

@@ -71,7 +71,7 @@ Public Class dialogoArreglaCaja
         controlesDeshabilitados = previo
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles jFrecuencia.SelectedIndexChanged
+    Private Sub jFrecuencia_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles jFrecuencia.SelectedIndexChanged
         If controlesDeshabilitados Then
             Exit Sub
         End If
