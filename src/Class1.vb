@@ -82,10 +82,10 @@ Public Class linearray
             If numero_de_subbajos = 1 Then
                 puntoRelativoSubbajo.X = 0
                 puntoRelativoSubbajo.Y = -Me.modelSub.alto / 2
-                puntoRelativoSubbajo = CType(Me.subbajo(1).imagen.rotar(puntoRelativoSubbajo, rotacion), PointF)
+                puntoRelativoSubbajo = Me.subbajo(1).imagen.rotar(puntoRelativoSubbajo, rotacion)
                 puntoRelativoSubbajo2.X = 0                 ' ubicación relativa de un subbajo en la pila. La primera en este caso!
                 puntoRelativoSubbajo2.Y = -Me.modelSub.alto ' ubicación relativa, aproximada
-                puntoRelativoSubbajo2 = CType(Me.subbajo(1).imagen.rotar(puntoRelativoSubbajo2, rotacion), PointF)
+                puntoRelativoSubbajo2 = Me.subbajo(1).imagen.rotar(puntoRelativoSubbajo2, rotacion)
                 Me.subbajo(1).imagen.ubicacion.Y = ubicacion.Y + puntoRelativoSubbajo.Y      ' calculo del punto de enganche
                 Me.subbajo(1).imagen.ubicacion.X = ubicacion.X + puntoRelativoSubbajo.X      ' calculo del punto de enganche
                 Me.subbajo(1).imagen.rotacion = rotacion
@@ -97,13 +97,13 @@ Public Class linearray
             If numero_de_subbajos = 2 Then
                 puntoRelativoSubbajo.X = 0
                 puntoRelativoSubbajo.Y = -Me.modelSub.alto / 2                    ' ubicación relativa de un subbajo en la pila. La primera en este caso!
-                puntoRelativoSubbajo = CType(Me.subbajo(1).imagen.rotar(puntoRelativoSubbajo, rotacion), PointF)
+                puntoRelativoSubbajo = Me.subbajo(1).imagen.rotar(puntoRelativoSubbajo, rotacion)
                 puntoRelativoSubbajo2.X = 0                                 ' ubicación relativa de un subbajo en la pila. La primera en este caso!
                 puntoRelativoSubbajo2.Y = -Me.modelSub.alto / 2 - Me.modelSub.alto                    ' ubicación relativa, aproximada
-                puntoRelativoSubbajo2 = CType(Me.subbajo(1).imagen.rotar(puntoRelativoSubbajo2, rotacion), PointF)
+                puntoRelativoSubbajo2 = Me.subbajo(1).imagen.rotar(puntoRelativoSubbajo2, rotacion)
                 puntoRelativoSubbajo3.X = 0
                 puntoRelativoSubbajo3.Y = -Me.modelSub.alto * 2
-                puntoRelativoSubbajo3 = CType(Me.subbajo(1).imagen.rotar(puntoRelativoSubbajo3, rotacion), PointF)
+                puntoRelativoSubbajo3 = Me.subbajo(1).imagen.rotar(puntoRelativoSubbajo3, rotacion)
 
                 Me.subbajo(1).imagen.ubicacion.Y = ubicacion.Y + puntoRelativoSubbajo.Y      ' calculo del punto de enganche
                 Me.subbajo(1).imagen.ubicacion.X = ubicacion.X + puntoRelativoSubbajo.X      ' calculo del punto de enganche
@@ -166,11 +166,10 @@ Public Class linearray
     Public Sub autoCopiaImagenDeModelo()
         Dim speakerPuntero As altavozarray
         Dim subbajoPuntero As subbajo
-        Dim i, j, k, m As Integer
+        Dim i, j, k As Integer
 
         For i = 1 To numero_de_speakers                         ' para cada speaker en la line
-            m = i
-            speakerPuntero = Me.speaker(m)
+            speakerPuntero = Me.speaker(i)
             speakerPuntero.imagen.numero_de_puntos = model.imagen.numero_de_puntos
             speakerPuntero.imagen.numero_de_lineas = model.imagen.numero_de_lineas
             speakerPuntero.imagen.numeroDePuntoAnclajeInferior = model.imagen.numeroDePuntoAnclajeInferior
@@ -193,8 +192,7 @@ Public Class linearray
         Next i
 
         For i = 1 To Me.numero_maximo_de_subbajos
-            m = i
-            subbajoPuntero = Me.subbajo(m)
+            subbajoPuntero = Me.subbajo(i)
             subbajoPuntero.imagen.numero_de_puntos = modelSub.imagen.numero_de_puntos
             subbajoPuntero.imagen.numero_de_lineas = modelSub.imagen.numero_de_lineas
             subbajoPuntero.imagen.numeroDePuntoAnclajeInferior = modelSub.imagen.numeroDePuntoAnclajeInferior

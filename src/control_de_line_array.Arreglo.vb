@@ -196,10 +196,8 @@ Partial Public Class control_de_line_array
 
     Private Sub comboModeloSubArray_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboModeloSubArray.SelectedIndexChanged
         If gpa.controles_deshabilitados Then Exit Sub
-        Dim combo_modelo_sub As ComboBox = sender
-        Dim numero As String = combo_modelo_sub.Text
         ' The sub model is swapped without lineArray.reset, so the per-box settings are kept.
-        lineArray.modelSub = Modelos.getModeloSubByName(numero)
+        lineArray.modelSub = Modelos.getModeloSubByName(comboModeloSubArray.Text)
         lineArray.actualizar_puntos()
         variacionEnSistema()
     End Sub

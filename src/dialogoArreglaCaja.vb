@@ -141,15 +141,14 @@ Public Class dialogoArreglaCaja
         Dim j As Integer
         Dim v As Double
         i = jFrecuencia.SelectedIndex + 1
-        v = Convert.ToDouble(jOmni.Value)
+        v = jOmni.Value
         For j = 0 To 36
             miModelo.patron(i, j) = v
         Next
-        j = i
         For c As Integer = 0 To 36
             ' Same mirroring as in cambio, written as 36 + c from 36 - c: c = 26 copies column 10
             ' into 62.
-            miModelo.patron(j, c + 36) = miModelo.patron(j, 36 - c)
+            miModelo.patron(i, c + 36) = miModelo.patron(i, 36 - c)
         Next
         actualizarControles()
         gpa.decisionnueva()
