@@ -73,19 +73,19 @@ Public Class Modelos
             .maxSpl = 130
 
 
-            Dim scut As New StringReader(My.Resources.gema_fusion)
+            Dim lector As New StringReader(My.Resources.gema_fusion)
 
             ' Reads 31 rows of 37 values, row by row, so the resource needs at least 1147
             ' lines in that order; lines past that are ignored. Val accepts only a period as
             ' the decimal separator, whatever the system culture.
             For i = 1 To 31 'verticales
                 For j = 0 To 36 ' horizontales
-                    .patron(i, j) = Val(scut.ReadLine)
+                    .patron(i, j) = Val(lector.ReadLine)
 
                 Next
             Next
 
-            scut.Close()
+            lector.Close()
 
             For i = 1 To 31
                 For j = 0 To 36
@@ -166,16 +166,16 @@ Public Class Modelos
 
 
             ' Same 1147-line, row-by-row layout as the other mirrored models.
-            Dim scut As New StringReader(My.Resources.black_fusion)
+            Dim lector As New StringReader(My.Resources.black_fusion)
 
             For i = 1 To 31 'verticales
                 For j = 0 To 36 ' horizontales
-                    .patron(i, j) = Val(scut.ReadLine)
+                    .patron(i, j) = Val(lector.ReadLine)
 
                 Next
             Next
 
-            scut.Close()
+            lector.Close()
 
             For i = 1 To 31
                 For j = 0 To 36
@@ -251,16 +251,16 @@ Public Class Modelos
             .maxSpl = 137
 
 
-            Dim scut As New StringReader(My.Resources.giro4maquillado)
+            Dim lector As New StringReader(My.Resources.giro4maquillado)
 
             For i = 1 To 31 'verticales
                 For j = 0 To 36 ' horizontales
-                    .patron(i, j) = Val(scut.ReadLine)
+                    .patron(i, j) = Val(lector.ReadLine)
 
                 Next
             Next
 
-            scut.Close()
+            lector.Close()
 
             For i = 1 To 31
                 For j = 0 To 36
@@ -333,16 +333,16 @@ Public Class Modelos
             .maxSpl = 133
 
 
-            Dim scut As New StringReader(My.Resources.luma_fusion)
+            Dim lector As New StringReader(My.Resources.luma_fusion)
 
             For i = 1 To 31 'verticales
                 For j = 0 To 36 ' horizontales
-                    .patron(i, j) = Val(scut.ReadLine)
+                    .patron(i, j) = Val(lector.ReadLine)
 
                 Next
             Next
 
-            scut.Close()
+            lector.Close()
 
             For i = 1 To 31
                 For j = 0 To 36
@@ -418,23 +418,23 @@ Public Class Modelos
             .maxSpl = 128
 
 
-            Dim scut As New StringReader(My.Resources.BRAZILfzVer)
+            Dim lector As New StringReader(My.Resources.BRAZILfzVer)
 
             ' The first resource line replaces the 128 set above.
-            .maxSpl = Val(scut.ReadLine)
+            .maxSpl = Val(lector.ReadLine)
 
             For i = 1 To 31
-                .respuesta(i) = Val(scut.ReadLine)
+                .respuesta(i) = Val(lector.ReadLine)
             Next
 
             For i = 1 To 31 'verticales
                 For j = 0 To 72 ' horizontales
-                    .patron(i, j) = Val(scut.ReadLine)
+                    .patron(i, j) = Val(lector.ReadLine)
 
                 Next
             Next
 
-            scut.Close()
+            lector.Close()
 
             .alto = 0.26
             .profundidad = 0.25
@@ -491,16 +491,16 @@ Public Class Modelos
 
 
             ' Same row-by-row 1147-line layout; the mirror below fills the other half.
-            Dim scut As New StringReader(My.Resources.modeloAntiguoPssoLine)
+            Dim lector As New StringReader(My.Resources.modeloAntiguoPssoLine)
 
             For i = 1 To 31 'verticales
                 For j = 0 To 36 ' horizontales
-                    .patron(i, j) = Val(scut.ReadLine)
+                    .patron(i, j) = Val(lector.ReadLine)
 
                 Next
             Next
 
-            scut.Close()
+            lector.Close()
 
             For i = 1 To 31
                 For j = 0 To 36
@@ -568,19 +568,19 @@ Public Class Modelos
 
 
             ' The resource is read in a different order from the others; see the loop below.
-            Dim scut As New StringReader(My.Resources._208mk)
+            Dim lector As New StringReader(My.Resources._208mk)
 
             ' This resource is stored column by column: 37 blocks of 31 lines, one block per
             ' horizontal column. The other pattern resources are row by row, so the loop order
             ' here must not be swapped.
             For j = 0 To 36 ' horizontales
                 For i = 1 To 31 'verticales
-                    .patron(i, j) = Val(scut.ReadLine)
+                    .patron(i, j) = Val(lector.ReadLine)
 
                 Next
             Next
 
-            scut.Close()
+            lector.Close()
             '--------------calculando el angulamiento vertical medio:
             Dim fase(31) As Double
 
@@ -689,15 +689,15 @@ Public Class Modelos
 
             ' The lookups match this name exactly, including case and spaces.
             .name = "OLB1202 VER"
-            Dim scut As New StringReader(My.Resources.ONEALolb1202_ver)
+            Dim lector As New StringReader(My.Resources.ONEALolb1202_ver)
             .maxSpl = 119
             For i = 1 To 31 'verticales
                 For j = 0 To 36 ' horizontales
-                    .patron(i, j) = Val(scut.ReadLine)
+                    .patron(i, j) = Val(lector.ReadLine)
 
                 Next
             Next
-            scut.Close()
+            lector.Close()
 
             For i = 1 To 31
                 For j = 0 To 36
@@ -722,15 +722,15 @@ Public Class Modelos
         With subModel(numeroDeModelosSub)
 
             .name = "OPSB"
-            Dim scut As New StringReader(My.Resources.ONEALopsb_horizontal)
+            Dim lector As New StringReader(My.Resources.ONEALopsb_horizontal)
             .maxSpl = 120
             For i = 1 To 31 'verticales
                 For j = 0 To 36 ' horizontales
-                    .patron(i, j) = Val(scut.ReadLine)
+                    .patron(i, j) = Val(lector.ReadLine)
 
                 Next
             Next
-            scut.Close()
+            lector.Close()
 
             For i = 1 To 31
                 For j = 0 To 36
@@ -775,15 +775,15 @@ Public Class Modelos
         With subModel(numeroDeModelosSub)
 
             .name = "OLB1202 HOR"
-            Dim scut As New StringReader(My.Resources.ONEALolb1202_hor)
+            Dim lector As New StringReader(My.Resources.ONEALolb1202_hor)
             .maxSpl = 119
             For i = 1 To 31 'verticales
                 For j = 0 To 36 ' horizontales
-                    .patron(i, j) = Val(scut.ReadLine)
+                    .patron(i, j) = Val(lector.ReadLine)
 
                 Next
             Next
-            scut.Close()
+            lector.Close()
 
             For i = 1 To 31
                 For j = 0 To 36
@@ -805,15 +805,15 @@ Public Class Modelos
         With subModel(numeroDeModelosSub)
 
             .name = "OLB602 HOR"
-            Dim scut As New StringReader(My.Resources.ONEALolb602_hor)
+            Dim lector As New StringReader(My.Resources.ONEALolb602_hor)
             .maxSpl = 117
             For i = 1 To 31 'verticales
                 For j = 0 To 36 ' horizontales
-                    .patron(i, j) = Val(scut.ReadLine)
+                    .patron(i, j) = Val(lector.ReadLine)
 
                 Next
             Next
-            scut.Close()
+            lector.Close()
 
             For i = 1 To 31
                 For j = 0 To 36
@@ -835,15 +835,15 @@ Public Class Modelos
         With subModel(numeroDeModelosSub)
 
             .name = "OLB602 VER"
-            Dim scut As New StringReader(My.Resources.ONEALolb602_ver)
+            Dim lector As New StringReader(My.Resources.ONEALolb602_ver)
             .maxSpl = 117
             For i = 1 To 31 'verticales
                 For j = 0 To 36 ' horizontales
-                    .patron(i, j) = Val(scut.ReadLine)
+                    .patron(i, j) = Val(lector.ReadLine)
 
                 Next
             Next
-            scut.Close()
+            lector.Close()
 
             For i = 1 To 31
                 For j = 0 To 36
