@@ -77,19 +77,19 @@ Public Class figura2d
     End Sub
 
     Public Function getPuntoColgado()
-        Dim mayorX As PointF
+        Dim mayor As PointF
         Dim a As Integer
-        ' Index 0 is skipped and mayorX starts at (0,0), so each coordinate is the largest vertex
+        ' Index 0 is skipped and mayor starts at (0,0), so each coordinate is the largest vertex
         ' value but never below zero. X and Y may come from different vertices.
         For a = 1 To numero_de_puntos
-            If vertice(a).x > mayorX.x Then
-                mayorX.x = vertice(a).x
+            If vertice(a).x > mayor.x Then
+                mayor.x = vertice(a).x
             End If
-            If vertice(a).y > mayorX.y Then
-                mayorX.y = vertice(a).y
+            If vertice(a).y > mayor.y Then
+                mayor.y = vertice(a).y
             End If
         Next
-        getPuntoColgado = mayorX
+        getPuntoColgado = mayor
     End Function
 
 
